@@ -343,9 +343,13 @@ Public Class Main
             request.ContentType = "application/x-www-form-urlencoded"
 
 
-            ' GetResponse throws WebException on network errors or error status codes instead of
-            ' returning Nothing, and it blocks the UI thread.
-            Dim response As WebResponse = request.GetResponse()
+            ' GetResponse throws WebException on network errors or error status codes; it is caught
+            ' so that response stays Nothing and no update window opens. It blocks the UI thread.
+            Dim response As WebResponse = Nothing
+            Try
+                response = request.GetResponse()
+            Catch ex As WebException
+            End Try
 
             If Not response Is Nothing Then
                 Dim strm As Stream = response.GetResponseStream()

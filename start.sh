@@ -1,0 +1,13 @@
+#!/usr/bin/env bash
+# Starts UberoidTool in the current folder, the one that holds firmwareinstall. The stand-in update
+# server (stubs/UpdateServer) starts first on 127.0.0.1 at port UPDATE_PORT (8765 unless set), the
+# program reaches it as its HTTP proxy, and it is stopped when the program exits.
+set -eu
+repo=$(cd "$(dirname "$0")" && pwd)
+port=${UPDATE_PORT:-8765}
+dotnet build -v q --nologo "$repo/src" >/dev/null
+dotnet build -v q --nologo "$repo/stubs/UpdateServer" >/dev/null
+mono "$repo/stubs/UpdateServer/bin/Debug/net48/UpdateServer.exe" "$port" &
+server=$!
+trap 'kill $server' EXIT
+http_proxy=http://127.0.0.1:$port mono "$repo/src/bin/Debug/net48/UberoidTool.exe"
