@@ -199,8 +199,11 @@ Public Class Main
     ''' A missing Src or a Cancel leaves the default False.
     ''' </summary>
     Public Function CopyDirectory(ByVal Src As String, ByVal Dest As String, Optional bQuiet As Boolean = False) As Boolean
+        ' Mono maps backslashes in file calls but not in the directory calls below.
+        Src = Src.Replace("\"c, Path.DirectorySeparatorChar)
+        Dest = Dest.Replace("\"c, Path.DirectorySeparatorChar)
         If Not Directory.Exists(Src) Then
-            MsgBox("Folder 'InstallFirmware' not found !", vbExclamation )
+            MsgBox("Folder 'firmwareinstall' not found !", vbExclamation )
             Exit Function
         End If
 
@@ -261,9 +264,9 @@ Public Class Main
             Dim bytes As Byte()
             Dim rm As New System.Resources.ResourceManager("UberoidTool.Resources", System.Reflection.Assembly.GetExecutingAssembly())
 
-            ' The original autorun.sh is kept before it is replaced. File.Copy without overwrite
-            ' throws if autorun_org.sh already exists, e.g. on a second transfer to the same card.
-            File.Copy(FilePath & "FirmwareInstall\autorun.sh", FilePath & "FirmwareInstall\autorun_org.sh")
+            ' The original autorun.sh, just copied afresh from the source, is kept before it is
+            ' replaced, over the backup of an earlier transfer to the same card.
+            File.Copy(FilePath & "FirmwareInstall\autorun.sh", FilePath & "FirmwareInstall\autorun_org.sh", True)
             ' Names must match entries in the embedded "UberoidTool.Resources", and each entry
             ' must be a byte array for DirectCast.
             bytes = DirectCast(rm.GetObject("autorun"), Byte())

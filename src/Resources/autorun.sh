@@ -1,0 +1,1 @@
+# autorun.sh: placeholder for the firmware install script that replaces FirmwareInstall/autorun.sh
