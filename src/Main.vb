@@ -254,9 +254,8 @@ Public Class Main
         btGreen.Enabled = False
 
         Application.DoEvents()
-        ' The source is the current directory, not AppPath, and the two differ when the tool is
-        ' started from elsewhere.
-        CurrentPath = Environment.CurrentDirectory & "\"
+        ' The source lies next to the program, whatever folder the tool is started from.
+        CurrentPath = AppPath
         FilePath = DriveList1.Text
         ' FilePath is a drive root such as "E:\", so the target becomes "E:\FirmwareInstall".
         If CopyDirectory(CurrentPath & "firmwareinstall", FilePath & "FirmwareInstall", False) = True Then

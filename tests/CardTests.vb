@@ -1,9 +1,11 @@
 Imports System.IO
+Imports System.Reflection
 Imports UberoidTool
 
 ''' <summary>
 ''' A card is a folder named E: in a temporary working directory, put into DriveList1 as E:\ (no
-''' drive is ever listed as removable under Mono on Linux). stubs/ is on PATH for format.com.
+''' drive is ever listed as removable under Mono on Linux). The program's folder, where the
+''' firmware lies, is another folder beside it. stubs/ is on PATH for format.com.
 ''' </summary>
 Public Class CardTests
     Implements IDisposable
@@ -12,11 +14,14 @@ Public Class CardTests
     Private ReadOnly directoryBefore As String = Environment.CurrentDirectory
     Private ReadOnly work As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly card As String = Path.Combine(work, "E:")
+    Private ReadOnly program As String = Path.Combine(work, "program")
 
     Public Sub New()
         Directory.CreateDirectory(card)
         Environment.CurrentDirectory = work
         form.Show()
+        ' Under the test host, Application.StartupPath is the test platform's folder.
+        GetType(Main).GetField("AppPath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, program & "\")
         ' The update prompt at start is UpdateCheckTests' part.
         form.OnStart.Enabled = False
         form.DriveList1.Items.Add("E:\")
@@ -40,9 +45,9 @@ Public Class CardTests
     End Function
 
     Private Sub MakeFirmware()
-        Directory.CreateDirectory(Path.Combine(work, "firmwareinstall", "env"))
-        File.WriteAllText(Path.Combine(work, "firmwareinstall", "autorun.sh"), "original autorun")
-        File.WriteAllText(Path.Combine(work, "firmwareinstall", "uzImage.bin"), "kernel")
+        Directory.CreateDirectory(Path.Combine(program, "firmwareinstall", "env"))
+        File.WriteAllText(Path.Combine(program, "firmwareinstall", "autorun.sh"), "original autorun")
+        File.WriteAllText(Path.Combine(program, "firmwareinstall", "uzImage.bin"), "kernel")
     End Sub
 
     <Fact>
