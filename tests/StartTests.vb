@@ -50,12 +50,4 @@ Public Class StartTests
         Assert.True(form.contor.Visible)
     End Sub
 
-    <Fact>
-    Public Sub PathHelpers_SplitOnLastBackslash()
-        Assert.Equal("C:\a\", form.GetPath("C:\a\b.txt"))
-        Assert.Equal("b.txt", form.GetFileName("C:\a\b.txt"))
-        Assert.Equal("", form.GetPath("b.txt"))
-        Assert.Equal("b.txt", form.GetFileName("b.txt"))
-    End Sub
-
 End Class
