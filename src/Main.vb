@@ -8,7 +8,7 @@ Imports Microsoft.VisualBasic
 
 Public Class Main
     Const WM_DEVICECHANGE As Integer = &H219
-    Dim FileName, FilePath, BackupPath, AppPath, CurrentPath As String
+    Dim FileName, FilePath, BackupPath, AppPath As String
     Dim salvare_necesara As Boolean
     Dim model As String
     Dim id_reclama As Integer
@@ -254,11 +254,10 @@ Public Class Main
         btGreen.Enabled = False
 
         Application.DoEvents()
-        ' The source lies next to the program, whatever folder the tool is started from.
-        CurrentPath = AppPath
         FilePath = DriveList1.Text
+        ' The source lies next to the program, whatever folder the tool is started from.
         ' FilePath is a drive root such as "E:\", so the target becomes "E:\FirmwareInstall".
-        If CopyDirectory(CurrentPath & "firmwareinstall", FilePath & "FirmwareInstall", False) = True Then
+        If CopyDirectory(AppPath & "firmwareinstall", FilePath & "FirmwareInstall", False) = True Then
 
             Dim bytes As Byte()
             Dim rm As New System.Resources.ResourceManager("UberoidTool.Resources", System.Reflection.Assembly.GetExecutingAssembly())
