@@ -62,9 +62,9 @@ Public Class Main
     End Sub
 
    Public Sub EnumUSBDrive(ByVal Box As ComboBox)
-        Dim MM As IO.DriveInfo() = IO.DriveInfo.GetDrives()
+        Dim DisksArray As IO.DriveInfo() = IO.DriveInfo.GetDrives()
         Box.Items.Clear()
-        For Each DriveLoop As System.IO.DriveInfo In MM
+        For Each DriveLoop As System.IO.DriveInfo In DisksArray
             ' IsReady skips card-reader slots with no media in them.
             If DriveLoop.IsReady AndAlso DriveLoop.DriveType = IO.DriveType.Removable Then
                 Box.Items.Add(DriveLoop.Name)
@@ -224,20 +224,20 @@ Public Class Main
             Directory.CreateDirectory(Dest)
         End If
 
-        Dim files() As String
-        Dim dirs() As String = Directory.GetFileSystemEntries(Src)
+        Dim nameParts() As String
+        Dim entries() As String = Directory.GetFileSystemEntries(Src)
 
-        For Each strItem As String In dirs
+        For Each strItem As String In entries
             If Directory.Exists(strItem) Then
                 ' bQuiet is True so subfolders that already exist don't prompt again.
                 CopyDirectory(strItem, Dest & Path.GetFileName(strItem), True)
             Else
                 File.Copy(strItem, Dest & Path.GetFileName(strItem),True)
-                files = strItem.Split("\"c)
+                nameParts = strItem.Split("\"c)
                 ' Names of 50 characters or more aren't shown, and the label keeps the previous
                 ' name.
-                If files(files.Length - 1).Length < 50 Then
-                    wait_s4.Text = "Copy file : " & files(files.Length - 1)
+                If nameParts(nameParts.Length - 1).Length < 50 Then
+                    wait_s4.Text = "Copy file : " & nameParts(nameParts.Length - 1)
                 End If
                 ' Copying runs on the UI thread, so this repaints the label between files.
                 Application.DoEvents()
