@@ -31,8 +31,7 @@ Public Class Main
         Dim temp() As String = filename.Split("\"c)
         Dim result As String = ""
 
-        For i As Integer = 0 To _
-         temp.Length - 2
+        For i As Integer = 0 To temp.Length - 2
             result += temp(i) & "\"
         Next i
         Return result
